@@ -5,13 +5,6 @@ Public Class frmCustom
     Private area As Rectangle
     Private dragging As Boolean = False
 
-    Private Sub frmCustom_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
-        ' Each selection starts fresh.
-        dragging = False
-        area = Rectangle.Empty
-        Me.Invalidate()
-    End Sub
-
     Private Sub frmCustom_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown
         If e.Button = MouseButtons.Left Then
             dragging = True
@@ -31,7 +24,6 @@ Public Class frmCustom
     Private Sub frmCustom_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseUp
         If dragging = False Then Exit Sub
         frmCustom_MouseMove(sender, e)
-        dragging = False
         Finish()
         ' A click without a drag captures nothing.
         If area.Width > 0 And area.Height > 0 Then
@@ -54,6 +46,7 @@ Public Class frmCustom
 
     ' Hides both forms and lets the screen repaint, so that neither is in the picture.
     Private Sub Finish()
+        dragging = False
         Me.Hide()
         frmBG.Hide()
         For i As Integer = 1 To 5

@@ -97,7 +97,7 @@ Public Class MainFormTests
         Dim file As String = Path.Combine(Path.GetTempPath(), "sscapture-save-test.png")
         IO.File.Delete(file)
         ' The dialog is modal: the file name is typed into it as a user would.
-        Process.Start("sh", "-c ""sleep 2; xdotool type --delay 20 " & file & "; xdotool key Return""")
+        Process.Start("sh", "-c ""xdotool search --sync --name 'Select where' >/dev/null; sleep 0.5; xdotool type --delay 20 " & file & "; xdotool key Return""")
         f.SaveToolStripMenuItem.PerformClick()
         Using saved As Image = Image.FromFile(file)
             Assert.Equal(f.preview.Image.Size, saved.Size)
