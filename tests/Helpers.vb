@@ -36,11 +36,4 @@ Module Helpers
             Process.Start("xdotool", "keyup " & keys).WaitForExit()
         End Try
     End Sub
-
-    Sub Pump()
-        For i As Integer = 1 To 10
-            Application.DoEvents()
-            Threading.Thread.Sleep(20)
-        Next
-    End Sub
 End Module
