@@ -1,6 +1,7 @@
 Public Class frmMain
 
     Private Declare Function GetAsyncKeyState Lib "user32" (ByVal vkeys As Keys) As Short
+    Private mainkeywasdown As Boolean = False
 
     Private Sub frmMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' The icon is hidden on close so it does not stay in the tray after the program has
@@ -113,9 +114,12 @@ Public Class frmMain
     Private Sub tmrKeys_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrKeys.Tick
 
         ' Any nonzero result counts, so a key pressed since the previous poll also qualifies, not
-        ' only one held down now. Control and Shift are read through ControlKey and ShiftKey
-        ' because Keys.Control and Keys.Shift are modifier flags, not virtual-key codes.
-        Dim mainkeypressed As Boolean = GetAsyncKeyState(mainkey) <> 0
+        ' only one held down now. The main key counts only on the tick it goes down, so a key held
+        ' over several ticks captures once. Control and Shift are read through ControlKey and
+        ' ShiftKey because Keys.Control and Keys.Shift are modifier flags, not virtual-key codes.
+        Dim mainkeydown As Boolean = GetAsyncKeyState(mainkey) <> 0
+        Dim mainkeypressed As Boolean = mainkeydown And Not mainkeywasdown
+        mainkeywasdown = mainkeydown
         Dim ctrlkeypressed As Boolean = GetAsyncKeyState(Keys.ControlKey) <> 0
         Dim tabkeypressed As Boolean = GetAsyncKeyState(Keys.Tab) <> 0
         Dim shiftkeypressed As Boolean = GetAsyncKeyState(Keys.ShiftKey) <> 0
@@ -175,6 +179,7 @@ Public Class frmMain
         If mode = 0 Then
             cFullScreen()
         Else
+            frmBG.Show()
             frmCustom.Show()
         End If
     End Sub
@@ -243,6 +248,7 @@ Public Class frmMain
         If mode = 0 Then
             cFullScreen()
         Else
+            frmBG.Show()
             frmCustom.Show()
         End If
     End Sub

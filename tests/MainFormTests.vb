@@ -79,6 +79,8 @@ Public Class MainFormTests
         Dim captures = Function(keys As String) As Boolean
                            Dim before As Integer = count
                            WhileDown(keys, Sub() Raise(f.tmrKeys, "OnTick", EventArgs.Empty))
+                           ' The timer ticks on once the keys are up, so the next press counts as new.
+                           Raise(f.tmrKeys, "OnTick", EventArgs.Empty)
                            Return count = before + 1
                        End Function
         Assert.True(captures(asked & "F5"))
